@@ -1,0 +1,3 @@
+Public Class StartScreen
+
+End Class
