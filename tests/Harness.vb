@@ -50,17 +50,11 @@ Friend Module Harness
     Private Sub msgWatcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles msgWatcher.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If form.GetType().Name = "MessageBoxForm" AndAlso form.Visible Then
-                Messages.Add(CStr(Field(form, "msgbox_text")))
-                For Each button As Button In CType(Field(form, "buttons"), Button())
-                    If button IsNot Nothing AndAlso button.DialogResult = Answer Then button.PerformClick()
-                Next
+                Messages.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
+                form.DialogResult = Answer
             End If
         Next
     End Sub
-
-    Private Function Field(ByVal target As Object, ByVal name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
-    End Function
 
     ''' <summary>A fresh folder and program state, as at a new start; settings become its mc1.ini.</summary>
     Public Sub Fresh(Optional ByVal settings As String = Nothing, Optional ByVal connected As Boolean = True)
@@ -121,6 +115,8 @@ Friend Module Harness
         Dim failure As ExceptionDispatchInfo = Nothing
         Dim kick As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler kick.Tick, Sub()
+                                  ' Message boxes of the start come first; the scenario runs in the program's own loop.
+                                  If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
                                   kick.Stop()
                                   Try
                                       scenario()
