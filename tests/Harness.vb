@@ -70,6 +70,8 @@ Friend Module Harness
         iow.IowKitCloseDevice(1)
         Array.Clear(iow.IR_Code, 0, iow.IR_Code.Length)
         Array.Clear(iow.taste_ram, 0, iow.taste_ram.Length)
+        Array.Clear(iow.data, 0, iow.data.Length)
+        Array.Clear(iow.data_IR, 0, iow.data_IR.Length)
         iow.iowHandles(0) = 0
         iow.FN_Start = ""
         iow.start_OK = CheckState.Unchecked
