@@ -48,13 +48,16 @@ Friend Module Harness
     End Sub
 
     Private Sub msgWatcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles msgWatcher.Tick
-        For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If form.GetType().Name = "MessageBoxForm" AndAlso form.Visible Then
-                Messages.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
-                form.DialogResult = Answer
-            End If
+        For Each form In MessageBoxes().Where(Function(f) f.Visible)
+            Messages.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
+            form.DialogResult = Answer
         Next
     End Sub
+
+    ' The message boxes open now (Mono's own form class for MsgBox).
+    Private Function MessageBoxes() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+    End Function
 
     ''' <summary>A fresh folder and program state, as at a new start; settings become its mc1.ini.</summary>
     Public Sub Fresh(Optional ByVal settings As String = Nothing, Optional ByVal connected As Boolean = True)
@@ -118,7 +121,7 @@ Friend Module Harness
         Dim kick As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler kick.Tick, Sub()
                                   ' Message boxes of the start come first; the scenario runs in the program's own loop.
-                                  If Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType().Name = "MessageBoxForm") Then Return
+                                  If MessageBoxes().Any() Then Return
                                   kick.Stop()
                                   Try
                                       scenario()
