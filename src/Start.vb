@@ -78,6 +78,7 @@ Partial Public Class Start
 
         Me.Close()
         NotifyIcon.Icon = Nothing
+        NotifyIcon.Visible = False
         Application.Exit()
 
     End Sub

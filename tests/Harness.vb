@@ -174,7 +174,7 @@ Friend Module Harness
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             form.Close()
         Next
-        ' Under Mono a disposed tray icon stays registered, and its finalizer hangs at exit.
+        ' Tests that end without Beenden leave the tray icon shown; under Mono its finalizer then hangs at exit.
         If Forms.m_Start IsNot Nothing Then Forms.m_Start.NotifyIcon.Visible = False
         Forms.Start = Nothing
         Forms.StartScreen = Nothing

@@ -133,6 +133,7 @@ Public Class StartTests
                                         Assert.Contains("Programmende durch Benutzter", LogText())
                                         Assert.Equal(0, iow.IowKitGetProductId(iow.iowHandles(0)))
                                         Assert.Contains("IR_CODES: ;Hardware Taste 1;1", File.ReadAllText(SettingsFile))
+                                        Assert.False(Forms.m_Start.NotifyIcon.Visible)
                                     End Sub)
                    End Sub)
     End Sub
