@@ -196,7 +196,8 @@ Module Dateihandling
             If Mid(no, 1, 16) = "MC1 IR-INI DATEI" Then
 
                 ' Each line has the form name|text. A line starting with "|" gives a row with an
-                ' empty name, which save_ini never writes.
+                ' empty name, which save_ini never writes. A named line with no text is skipped, as
+                ' an empty column 1 ends the table for every loop over it.
                 While InStr(no, vbNewLine) <> 0
 
                     txt = Trim(Mid(no, 1, InStr(no, vbNewLine) - 1))
@@ -213,7 +214,7 @@ Module Dateihandling
                             i = i + 1
 
 
-                        ElseIf InStr(txt, "|") > 1 Then
+                        ElseIf InStr(txt, "|") > 1 And Trim(Mid(txt, InStr(txt, "|") + 1)) <> "" Then
 
                             IR_Code(0, i) = Trim(Mid(txt, 1, InStr(txt, "|") - 1))
                             IR_Code(1, i) = Trim(Mid(txt, InStr(txt, "|") + 1))
@@ -256,7 +257,11 @@ Module Dateihandling
         ElseIf e.Mode = PowerModes.Suspend Then
 
             If stopp_OK = CheckState.Checked Then
-                ExterneAnwendung.Kill()
+                Try
+                    ExterneAnwendung.Kill()
+                Catch ex As InvalidOperationException
+                    ' Never started, or already ended: nothing to stop.
+                End Try
             End If
 
             save_log("Rechner stoppt, IR-Trigger Stoppen")

@@ -44,13 +44,14 @@ Module IR_Steuerung
         'unicode string so we can use normal unicode functions to decode
         'them
         i = IowKitGetSerialNumber(iowHandles(0), serial_string(0))
-        ' Encoding.Unicode reads the buffer as UTF-16 little endian, two bytes per character.
-        IOW24_Serial = "Hardware Seriennummer: " + System.Text.Encoding.Unicode.GetString(serial_string)
+        ' Encoding.Unicode reads the buffer as UTF-16 little endian, two bytes per character, up to
+        ' the terminating NUL.
+        IOW24_Serial = "Hardware Seriennummer: " + System.Text.Encoding.Unicode.GetString(serial_string).Split(ChrW(0))(0)
 
         IOW24_Version = "Hardware Version: " & Mid(Hex(IowKitGetRevision(iowHandles(0))), 1, 1) & "." & Mid(Hex(IowKitGetRevision(iowHandles(0))), 2, 1) & "." & Mid(Hex(IowKitGetRevision(iowHandles(0))), 3, 1) & "." & Mid(Hex(IowKitGetRevision(iowHandles(0))), 4, 1)
 
-        save_log("Hardware Seriennummer: " + IOW24_Serial)
-        save_log("Hardware Version: " + IOW24_Version)
+        save_log(IOW24_Serial)
+        save_log(IOW24_Version)
 
         'read firmware version of the devices connected
 

@@ -110,14 +110,19 @@ Friend Class MC1_Config
         Dim i1 As Integer
         Dim product_id1 As Integer
 
-        ' Both direction pictures are hidden at the start of every tick, so a shown one stays for
-        ' at most one interval of 50 ms.
+        ' Both direction pictures and the IR indicator are hidden at the start of every tick, so a
+        ' shown one stays for at most one interval of 50 ms.
         If PB_Butt5_links.Visible Then
             PB_Butt5_links.Visible = False
         End If
 
         If PB_Butt5_rechts.Visible Then
             PB_Butt5_rechts.Visible = False
+        End If
+
+        If Not PB_IR_Auge.Visible = False Then
+            PB_IR_Auge.Visible = False
+
         End If
 
         data(0) = 0
@@ -131,12 +136,10 @@ Friend Class MC1_Config
                 ' Read 2 Bytes of Port Data
                 i1 = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
 
-                ' Convert.ToString drops leading zeros, so the Mid positions below hold only while
-                ' bit 7 is set. For &HEF the text is "11101111" and position 4 is bit 4, but for
-                ' &H7F it is "1111111" and position 4 is bit 3. A position past the end yields "",
-                ' and then neither branch changes that picture.
-                TL_links = Convert.ToString(data(1), 2)
-                TL_rechts = Convert.ToString(data(2), 2)
+                ' Padded to eight digits, so the Mid positions below address fixed bits: for &HEF the
+                ' text is "11101111" and for &H6F "01101111", and position 4 is bit 4 in both.
+                TL_links = Convert.ToString(data(1), 2).PadLeft(8, "0"c)
+                TL_rechts = Convert.ToString(data(2), 2).PadLeft(8, "0"c)
 
                 TB_BIN_E0.Text = TL_links
                 TB_BIN_E1.Text = TL_rechts
@@ -262,14 +265,6 @@ Friend Class MC1_Config
                 End If
 
             Loop Until (i1 = 0)
-
-
-
-
-            If Not PB_IR_Auge.Visible = False Then
-                PB_IR_Auge.Visible = False
-
-            End If
 
         End If
 

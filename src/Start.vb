@@ -149,11 +149,10 @@ Partial Public Class Start
         If handleState = 5377 Then
             Do
                 handleState = iowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
-                ' Convert.ToString drops leading zeros, so the Mid positions below address fixed
-                ' bits only when bit 7 is set. For 255 the string is "11111111" and position 4 is
-                ' the bit worth 16.
-                mydezi = Convert.ToString(data(1), 2)
-                mydezt = Convert.ToString(data(2), 2)
+                ' Padded to eight digits, so the Mid positions below address fixed bits. For 255
+                ' the string is "11111111" and position 4 is the bit worth 16.
+                mydezi = Convert.ToString(data(1), 2).PadLeft(8, "0"c)
+                mydezt = Convert.ToString(data(2), 2).PadLeft(8, "0"c)
                 save_log("Hardwaretaste: " & mydezi & "/" & mydezt)
 
                 ' Buttons are active low, so "0" means pressed. taste_ram(n) latches the press so
@@ -301,7 +300,7 @@ Partial Public Class Start
             ElseIf (InStr(IR_Code(2, i), taste)) = 1 Then
                 send_keys(IR_Code(0, i))
                 Exit Sub
-            ElseIf InStr(IR_Code(2, i), taste) = InStr(IR_Code(2, i), "/") + 2 Then
+            ElseIf InStr(IR_Code(2, i), "/") > 0 And InStr(IR_Code(2, i), taste) = InStr(IR_Code(2, i), "/") + 2 Then
                 send_keys(IR_Code(0, i))
                 Exit Sub
             End If
@@ -514,16 +513,12 @@ Partial Public Class Start
         MsgBox("Einstellungen gespeichert.")
     End Sub
     ''' <summary>
-    ''' Returns milliseconds within the current minute, 0 to 59999; at 12:34:56.789 it returns
-    ''' 56789. The value restarts at 0 each minute.
+    ''' Returns the time in milliseconds on a clock that does not restart, so the 800 ms and whf
+    ''' windows hold across the turn of a minute.
     ''' </summary>
-    Private Function zeit() As Integer
-        Dim na As Integer
-        If DateTime.Now.Second = 0 Then
-            na = DateTime.Now.Millisecond
-        Else
-            na = DateTime.Now.Second * 1000 + DateTime.Now.Millisecond
-        End If
+    Private Function zeit() As Long
+        Dim na As Long
+        na = DateTime.UtcNow.Ticks \ TimeSpan.TicksPerMillisecond
 
         Return na
     End Function

@@ -31,7 +31,7 @@ Module iow
     Public taste_ram(10) As Integer
     Public Butt_regler As Boolean
     Public dklick As Integer
-    Public tim As Integer
+    Public tim As Long
 
     Public RC5_Klartext(255) As String
     Public IR_Zähler As Integer

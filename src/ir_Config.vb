@@ -96,7 +96,7 @@ Public Class ir_Config
     'Funktion zum Doppelte eingaben verhindern
     Private Function ir_code_doppelt(ByVal code As String, ByVal taste As Integer) As Integer
         i = 0
-        f = 0
+        f = -1
         ' Grid rows and array entries share the index i, and the scan stops at the first entry
         ' whose function text IR_Code(1, i) is empty.
         Do Until iow.IR_Code(1, i) = ""
@@ -106,7 +106,7 @@ Public Class ir_Config
             End If
             i = i + 1
         Loop
-        ' Returns the first row whose column taste equals code, or 0 when no row matches.
+        ' Returns the first row whose column taste equals code, or -1 when no row matches.
         Return f
     End Function
     'Code Tabelle eintragen
@@ -114,7 +114,7 @@ Public Class ir_Config
         ' f is the shared field, and ir_code_doppelt also overwrites i, so this must not be called
         ' from inside a loop over i.
         f = ir_code_doppelt(ircode, taste)
-        If f = 0 Then
+        If f = -1 Then
             DataGridView1.Rows(position).Cells(taste).Value = ircode
         Else
             If MsgBox("Taste bereits verwendet für Funktion:" + Chr(13) + Chr(10) + """" + CStr(DataGridView1.Rows(f).Cells(2).Value) + """" + Chr(13) + Chr(10) + "Taste Ersetzen?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then

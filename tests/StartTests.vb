@@ -90,6 +90,10 @@ Public Class StartTests
                                             Report("0: 00 FF " & state)
                                         Next
                                         Assert.True(WaitFor(Function() box.Text = "1234879"), box.Text)
+                                        ' Key 1 while bit 7 of its port is clear.
+                                        Report("0: 00 FF 6F")
+                                        Report("0: 00 FF FF")
+                                        Assert.True(WaitFor(Function() box.Text = "12348791"), box.Text)
                                     End Sub)
                    End Sub)
     End Sub
@@ -100,8 +104,6 @@ Public Class StartTests
                        Fresh(Assignments)
                        RunConnected(Sub()
                                         Dim box = FrontTextBox()
-                                        ' zeit() restarts each minute: keep the 800 ms window away from the turn.
-                                        WaitFor(Function() Date.Now.Second < 55, 6000)
                                         ' Three presses of 2 within 800 ms, matched on either half of "2|0 / 2|1".
                                         For Each toggle In {"01", "00", "01"}
                                             Report("1: 0C 02 " & toggle & " 00 00 00 00 00")
@@ -119,6 +121,13 @@ Public Class StartTests
                                         Pump(700)
                                         Report("1: 0C 05 00 00 00 00 00 00")
                                         Assert.True(WaitFor(Function() box.Text = "b55"), box.Text)
+                                        ' 5 again 59.5 s after its last press, at an earlier point of its minute: no multi-tap.
+                                        WaitFor(Function() Date.Now.Second > 0, 2000)
+                                        Report("1: 0C 05 01 00 00 00 00 00")
+                                        Assert.True(WaitFor(Function() box.Text = "b555"), box.Text)
+                                        Pump(59500)
+                                        Report("1: 0C 05 00 00 00 00 00 00")
+                                        Assert.True(WaitFor(Function() box.Text = "b5555"), box.Text)
                                     End Sub)
                    End Sub)
     End Sub
@@ -154,6 +163,10 @@ Public Class StartTests
                                         Assert.True(WaitFor(Function() Forms.Start.CMS_Config.Enabled, 3000))
                                         Assert.True(Forms.Start.IR_Trigger.Enabled)
                                         iow.ExterneAnwendung.Kill()
+                                        ' Standby with the external program already ended still closes the device.
+                                        iow.ExterneAnwendung.WaitForExit()
+                                        Dateihandling.OnPowerModeChanged(Nothing, New PowerModeChangedEventArgs(PowerModes.Suspend))
+                                        Assert.Equal(0, iow.IowKitGetProductId(iow.iowHandles(0)))
                                     End Sub)
                    End Sub)
     End Sub

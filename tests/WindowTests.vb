@@ -28,6 +28,9 @@ Public Class WindowTests
                                         Assert.True(WaitFor(Function() window.PB_Butt1.Visible))
                                         Report("0: 00 FF FF")
                                         Assert.True(WaitFor(Function() Not window.PB_Butt1.Visible))
+                                        ' Key 1 while bit 7 of its port is clear.
+                                        Report("0: 00 FF 6F")
+                                        Assert.True(WaitFor(Function() window.PB_Butt1.Visible))
                                         Report("0: 00 FF FB")
                                         Assert.True(WaitFor(Function() window.PB_Butt5_links.Visible))
                                         Report("1: 0C 35 01 00 00 00 00 00")
@@ -88,6 +91,17 @@ Public Class WindowTests
                                         Forms.ir_Config.TSMI_loeschen.PerformClick()
                                         Forms.ir_Config.Cancel_Button.PerformClick()
                                         Assert.Equal("Hardware Taste 1", iow.IR_Code(3, 3))
+                                    End Sub)
+                       ' A key held by the very first row is found as well.
+                       Fresh("MC1 INI DATEI" & vbCrLf & "IR_CODES: ;Hardware Taste 1;{F1}" & vbCrLf)
+                       File.WriteAllText("mc1_ir.ini", "MC1 IR-INI DATEI" & vbCrLf & "{F1}|Hilfe" & vbCrLf & "{F2}|Umbenennen" & vbCrLf)
+                       RunConnected(Sub()
+                                        Forms.Start.CMS_Config.PerformClick()
+                                        ClickRow(Forms.ir_Config.DataGridView1, 1)
+                                        Answer = DialogResult.No
+                                        Forms.ir_Config.TSMI_HardwareTaste1.PerformClick()
+                                        Assert.Contains("""Hilfe""", Messages.Single())
+                                        Assert.Equal("", "" & Forms.ir_Config.DataGridView1.Rows(1).Cells(0).Value)
                                     End Sub)
                    End Sub)
     End Sub
