@@ -58,7 +58,7 @@ Module IR_Steuerung
         Product = IowKitGetProductId(iowHandles(0))
 
         ' Only this product ID gets the IR setup and has the triggers enabled.
-        If Product = &H1501 Then  'IOW-24
+        If Product = IOW24 Then
             id = 3
 
             '////////////////////////////////////////////////////////////////////

@@ -62,18 +62,18 @@ Partial Public Class Start
 
     Private Sub CMS_Quit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMS_Quit.Click
 
-        ' The output report is written only while the handle reports product ID 5377, and always
-        ' before the device is closed below.
-        If iowKitGetProductId(iowHandles(0)) = 5377 Then
+        ' The output report is written only while the handle reports an IOW24, and always before the
+        ' device is closed below.
+        If IowKitGetProductId(iowHandles(0)) = IOW24 Then
             data(0) = 0
             data(1) = 255
             data(2) = 255
-            Res = iowKitWrite(iowHandles(0), 0, data(0), 3)
+            Res = IowKitWrite(iowHandles(0), 0, data(0), 3)
 
         End If
 
         save_log("Programmende durch Benutzter")
-        iowKitCloseDevice(iowHandles(0))
+        IowKitCloseDevice(iowHandles(0))
         save_ini()
 
         Me.Close()
@@ -143,12 +143,12 @@ Partial Public Class Start
         Dim mydezt As String
         Dim handleState As Integer
 
-        handleState = iowKitGetProductId(iowHandles(0))
+        handleState = IowKitGetProductId(iowHandles(0))
 
 
-        If handleState = 5377 Then
+        If handleState = IOW24 Then
             Do
-                handleState = iowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+                handleState = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
                 ' Padded to eight digits, so the Mid positions below address fixed bits. For 255
                 ' the string is "11111111" and position 4 is the bit worth 16.
                 mydezi = Convert.ToString(data(1), 2).PadLeft(8, "0"c)
@@ -234,7 +234,7 @@ Partial Public Class Start
             Loop Until handleState = 0
 
             Do
-                handleState = iowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
+                handleState = IowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
                 If handleState = 8 Then
                     If beep_on = CheckState.Checked Then
                         System.Media.SystemSounds.Beep.Play()
