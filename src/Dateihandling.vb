@@ -4,7 +4,7 @@ Module Dateihandling
 
     Private i, x As Integer
     Private y As Short
-    Private no, txt As String
+    Private rest, txt As String
     Private IRC, HWT, TTB As String
 
 
@@ -58,20 +58,20 @@ Module Dateihandling
 
         If FileExists(ini_datei) Then
 
-            no = My.Computer.FileSystem.ReadAllText(ini_datei)
+            rest = My.Computer.FileSystem.ReadAllText(ini_datei)
 
 
             ' Entry - Sub
 
-            If Mid(no, 1, 13) = "MC1 INI DATEI" Then
+            If Mid(rest, 1, 13) = "MC1 INI DATEI" Then
 
                 ' Only text ending in vbNewLine is processed. save_ini ends every line with one,
                 ' so no entry is lost.
-                While InStr(no, vbNewLine) <> 0
+                While InStr(rest, vbNewLine) <> 0
 
-                    txt = Trim(Mid(no, 1, InStr(no, vbNewLine) - 1))
+                    txt = Trim(Mid(rest, 1, InStr(rest, vbNewLine) - 1))
                     ' The +2 skips the two characters of vbNewLine (CR LF).
-                    no = Trim(Mid(no, (InStr(no, vbNewLine) + 2)))
+                    rest = Trim(Mid(rest, (InStr(rest, vbNewLine) + 2)))
 
                     If Mid(txt, 1, 9) = "FN_Start:" Then
                         FN_Start = Trim(Mid(txt, 10))
@@ -188,20 +188,20 @@ Module Dateihandling
         If FileExists(ir_ini_datei) Then
 
             ' Encoding.Default reads the file in the system ANSI code page.
-            no = My.Computer.FileSystem.ReadAllText(ir_ini_datei, System.Text.Encoding.Default)
+            rest = My.Computer.FileSystem.ReadAllText(ir_ini_datei, System.Text.Encoding.Default)
 
 
             ' Entry - Sub
 
-            If Mid(no, 1, 16) = "MC1 IR-INI DATEI" Then
+            If Mid(rest, 1, 16) = "MC1 IR-INI DATEI" Then
 
                 ' Each line has the form name|text. A line starting with "|" gives a row with an
                 ' empty name, which save_ini never writes. A named line with no text is skipped, as
                 ' an empty column 1 ends the table for every loop over it.
-                While InStr(no, vbNewLine) <> 0
+                While InStr(rest, vbNewLine) <> 0
 
-                    txt = Trim(Mid(no, 1, InStr(no, vbNewLine) - 1))
-                    no = Trim(Mid(no, (InStr(no, vbNewLine) + 2)))
+                    txt = Trim(Mid(rest, 1, InStr(rest, vbNewLine) - 1))
+                    rest = Trim(Mid(rest, (InStr(rest, vbNewLine) + 2)))
 
                     ' Any line containing "##" anywhere is skipped.
                     If InStr(txt, "##") = 0 Then            ' bei Kommentaren keine Daten einlesen

@@ -72,7 +72,7 @@ Friend Class MC1_Config
 
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub MC1_Config_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Button_Timer.Enabled = False
         Button_Timer.Interval = 50
 
@@ -82,17 +82,17 @@ Friend Class MC1_Config
     End Sub
 
     Private Sub ReadButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim product_id1 As Integer
-        Dim i1 As Integer
+        Dim product_id As Integer
+        Dim Res As Integer
 
-        product_id1 = IowKitGetProductId(iowHandles(0))
-        If product_id1 = IOW24 Then
+        product_id = IowKitGetProductId(iowHandles(0))
+        If product_id = IOW24 Then
 
             ReadLabel.Text = "Reading from IOW"
             ReadLabel.Refresh()
 
             ' Read 2 Bytes of Port Data
-            i1 = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+            Res = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
 
             For zaehler As Integer = 0 To 2
             Next zaehler
@@ -107,8 +107,8 @@ Friend Class MC1_Config
 
     Private Sub Button_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Timer.Tick
         Dim TL_links, TL_rechts As String
-        Dim i1 As Integer
-        Dim product_id1 As Integer
+        Dim Res As Integer
+        Dim product_id As Integer
 
         ' Both direction pictures and the IR indicator are hidden at the start of every tick, so a
         ' shown one stays for at most one interval of 50 ms.
@@ -126,15 +126,15 @@ Friend Class MC1_Config
         End If
 
         data(0) = 0
-        product_id1 = IowKitGetProductId(iowHandles(0))
+        product_id = IowKitGetProductId(iowHandles(0))
 
         ' Only an IOW24 is polled. Any other product ID leaves the display as it is for this tick.
-        If Not product_id1 = IOW24 Then
+        If Not product_id = IOW24 Then
         Else
             ' Mit den Tasten blinken wir
             Do
                 ' Read 2 Bytes of Port Data
-                i1 = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+                Res = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
 
                 ' Padded to eight digits, so the Mid positions below address fixed bits: for &HEF the
                 ' text is "11101111" and for &H6F "01101111", and position 4 is bit 4 in both.
@@ -243,16 +243,16 @@ Friend Class MC1_Config
                     Butt_regler = False
                 End If
 
-            Loop Until (i1 = 0)
+            Loop Until (Res = 0)
 
             ' Like the key loop above, this one reads until no report is pending. Each tick works
             ' through every queued report, and the labels keep the last matching one.
             Do
                 ' Read IR Data
-                i1 = IowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
+                Res = IowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
                 ' Only complete 8-byte reports whose first byte is 12 are shown. Any other report
                 ' is read and dropped.
-                If i1 = 8 Then
+                If Res = 8 Then
                     If data_IR(0) = 12 Then
 
                         PB_IR_Auge.Visible = True
@@ -264,28 +264,28 @@ Friend Class MC1_Config
                     End If
                 End If
 
-            Loop Until (i1 = 0)
+            Loop Until (Res = 0)
 
         End If
 
     End Sub
 
     Private Sub CB_Enabled_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Enabled.CheckedChanged
-        Dim i1 As Integer
-        Dim product_id1 As Integer
+        Dim Res As Integer
+        Dim product_id As Integer
         If CB_Enabled.Checked = True Then
-            product_id1 = IowKitGetProductId(iowHandles(0))
-            If product_id1 = IOW24 Then
+            product_id = IowKitGetProductId(iowHandles(0))
+            If product_id = IOW24 Then
                 data(0) = 0
                 ' The 3-byte report is data(0) = 0 followed by one byte per port. Enabled writes
                 ' FF/FE and disabled writes FF/FF, so only bit 0 of the second port differs
                 ' between the two states.
                 data(1) = "&HFF"
                 data(2) = "&HFE"
-                i1 = IowKitWrite(iowHandles(0), 0, data(0), 3)
+                Res = IowKitWrite(iowHandles(0), 0, data(0), 3)
                 ' IowKitWrite returns the number of bytes written, and anything other than 3 is
                 ' reported. The text boxes below are updated either way.
-                If Not i1 = 3 Then
+                If Not Res = 3 Then
                     MsgBox("Write to IOW failed!", , "Error")
                 End If
 
@@ -295,7 +295,7 @@ Friend Class MC1_Config
                 TextVal2.Text = "FE"
 
                 ' Read 2 Bytes of Port Data
-                i1 = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+                Res = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
 
                 TB_BIN_E0.Text = Convert.ToString(data(1), 2)
                 TB_BIN_E1.Text = Convert.ToString(data(2), 2)
@@ -309,14 +309,14 @@ Friend Class MC1_Config
 
 
         If CB_Enabled.Checked = False Then
-            product_id1 = IowKitGetProductId(iowHandles(0))
+            product_id = IowKitGetProductId(iowHandles(0))
 
-            If product_id1 = IOW24 Then
+            If product_id = IOW24 Then
                 data(0) = 0
                 data(1) = "&HFF"
                 data(2) = "&HFF"
-                i1 = IowKitWrite(iowHandles(0), 0, data(0), 3)
-                If Not i1 = 3 Then
+                Res = IowKitWrite(iowHandles(0), 0, data(0), 3)
+                If Not Res = 3 Then
                     MsgBox("Write to IOW failed!", , "Error")
                 End If
 
@@ -324,7 +324,7 @@ Friend Class MC1_Config
                 TextVal2.Text = "FF"
 
                 ' Read 2 Bytes of Port Data
-                i1 = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+                Res = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
 
                 TB_BIN_E0.Text = Convert.ToString(data(1), 2)
                 TB_BIN_E1.Text = Convert.ToString(data(2), 2)

@@ -129,7 +129,7 @@ Partial Public Class Start
         IR_Trigger.Interval = 50
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMS_Config.Click
+    Private Sub CMS_Config_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMS_Config.Click
 
         ir_Config.Show()
     End Sub
@@ -139,82 +139,82 @@ Partial Public Class Start
     ''' 8-byte IR reports, and each loop ends when a non-blocking read returns 0.
     ''' </summary>
     Private Sub IR_Trigger_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IR_Trigger.Tick
-        Dim mydezi As String
-        Dim mydezt As String
-        Dim handleState As Integer
+        Dim TL_links As String
+        Dim TL_rechts As String
+        Dim Res As Integer
 
-        handleState = IowKitGetProductId(iowHandles(0))
+        Res = IowKitGetProductId(iowHandles(0))
 
 
-        If handleState = IOW24 Then
+        If Res = IOW24 Then
             Do
-                handleState = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
+                Res = IowKitReadNonBlocking(iowHandles(0), 0, data(0), 3)
                 ' Padded to eight digits, so the Mid positions below address fixed bits. For 255
                 ' the string is "11111111" and position 4 is the bit worth 16.
-                mydezi = Convert.ToString(data(1), 2).PadLeft(8, "0"c)
-                mydezt = Convert.ToString(data(2), 2).PadLeft(8, "0"c)
-                save_log("Hardwaretaste: " & mydezi & "/" & mydezt)
+                TL_links = Convert.ToString(data(1), 2).PadLeft(8, "0"c)
+                TL_rechts = Convert.ToString(data(2), 2).PadLeft(8, "0"c)
+                save_log("Hardwaretaste: " & TL_links & "/" & TL_rechts)
 
                 ' Buttons are active low, so "0" means pressed. taste_ram(n) latches the press so
                 ' key_send fires once per press, and a "1" releases the latch.
-                If Mid(mydezt, 4, 1) = "0" And taste_ram(1) = 0 Then
+                If Mid(TL_rechts, 4, 1) = "0" And taste_ram(1) = 0 Then
                     taste_ram(1) = 1
 
                     key_send("Hardware Taste 1")
 
 
-                ElseIf Mid(mydezt, 4, 1) = "1" Then
+                ElseIf Mid(TL_rechts, 4, 1) = "1" Then
                     taste_ram(1) = 0
 
 
                 End If
-                If Mid(mydezi, 5, 1) = "0" And taste_ram(2) = 0 Then
+                If Mid(TL_links, 5, 1) = "0" And taste_ram(2) = 0 Then
                     taste_ram(2) = 1
 
                     key_send("Hardware Taste 2")
 
 
-                ElseIf Mid(mydezi, 5, 1) = "1" Then
+                ElseIf Mid(TL_links, 5, 1) = "1" Then
                     taste_ram(2) = 0
 
                 End If
-                If Mid(mydezi, 6, 1) = "0" And taste_ram(3) = 0 Then
+                If Mid(TL_links, 6, 1) = "0" And taste_ram(3) = 0 Then
                     taste_ram(3) = 1
 
                     key_send("Hardware Taste 3")
 
 
-                ElseIf Mid(mydezi, 6, 1) = "1" Then
+                ElseIf Mid(TL_links, 6, 1) = "1" Then
                     taste_ram(3) = 0
                 End If
-                If Mid(mydezi, 7, 1) = "0" And taste_ram(4) = 0 Then
+                If Mid(TL_links, 7, 1) = "0" And taste_ram(4) = 0 Then
                     taste_ram(4) = 1
 
                     key_send("Hardware Taste 4")
 
 
-                ElseIf Mid(mydezi, 7, 1) = "1" Then
+                ElseIf Mid(TL_links, 7, 1) = "1" Then
                     taste_ram(4) = 0
 
                 End If
 
-                If Mid(mydezt, 5, 1) = "0" And taste_ram(7) = 0 Then
+                If Mid(TL_rechts, 5, 1) = "0" And taste_ram(7) = 0 Then
                     taste_ram(7) = 1
 
                     key_send("Drehrad Drücken")
 
 
-                ElseIf Mid(mydezt, 5, 1) = "1" Then
+                ElseIf Mid(TL_rechts, 5, 1) = "1" Then
                     taste_ram(7) = 0
 
                 End If
                 ' Knob: both phase bits at "1" arm Butt_regler, and the first phase to drop to "0"
                 ' gives the direction. A step is sent only if the previous step went the same way,
                 ' so the first detent after a reversal is swallowed.
-                If Mid(mydezt, 6, 2) = "11" Then
+                If Mid(TL_rechts, 6, 2) = "11" Then
                     Butt_regler = True
                 End If
-                If Mid(mydezt, 6, 1) = "0" And Butt_regler = True Then
+                If Mid(TL_rechts, 6, 1) = "0" And Butt_regler = True Then
                     If taste_ram(9) = 1 Then
                         key_send("Drehrad Links")
                     End If
@@ -222,7 +222,7 @@ Partial Public Class Start
                     Butt_regler = False
 
                 End If
-                If Mid(mydezt, 7, 1) = "0" And Butt_regler = True Then
+                If Mid(TL_rechts, 7, 1) = "0" And Butt_regler = True Then
                     If taste_ram(9) = 2 Then
                         key_send("Drehrad Rechts")
                     End If
@@ -231,11 +231,11 @@ Partial Public Class Start
 
                 End If
 
-            Loop Until handleState = 0
+            Loop Until Res = 0
 
             Do
-                handleState = IowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
-                If handleState = 8 Then
+                Res = IowKitReadNonBlocking(iowHandles(0), 1, data_IR(0), 8)
+                If Res = 8 Then
                     If beep_on = CheckState.Checked Then
                         System.Media.SystemSounds.Beep.Play()
                     End If
@@ -280,7 +280,7 @@ Partial Public Class Start
                     End If
                 End If
 
-            Loop Until handleState = 0
+            Loop Until Res = 0
         End If
     End Sub
     ''' <summary>
