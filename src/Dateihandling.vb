@@ -3,7 +3,6 @@ Imports Microsoft.Win32
 Module Dateihandling
 
     Private i, x As Integer
-    Private y As Short
     Private rest, txt As String
     Private IRC, HWT, TTB As String
 

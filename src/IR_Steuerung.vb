@@ -12,7 +12,6 @@ Module IR_Steuerung
         Dim i As Integer
         Dim Product As Integer
         Dim Res As Integer
-        Dim id As Integer
         Dim serial_string() As Byte
         ReDim serial_string(18)
 
@@ -59,8 +58,6 @@ Module IR_Steuerung
 
         ' Only this product ID gets the IR setup and has the triggers enabled.
         If Product = IOW24 Then
-            id = 3
-
             '////////////////////////////////////////////////////////////////////
             ' Eintragen der Values in eeprom von Config f. IR - Dekodierung
             ' am MC1

@@ -256,10 +256,10 @@ Friend Class MC1_Config
                     If data_IR(0) = 12 Then
 
                         PB_IR_Auge.Visible = True
-                        LBL_IR_Code.Text = CStr("IR-Code: " & data_IR(1) & " | " & data_IR(2))
+                        LBL_IR_Code.Text = "IR-Code: " & data_IR(1) & " | " & data_IR(2)
                         ' data_IR(1) indexes RC5_Klartext directly. Load fills only 0 to 63, and
                         ' 41, 43, 47 and 58 stay unset.
-                        LBL_IR_Klartext.Text = CStr(RC5_Klartext(data_IR(1)) & "                    ")
+                        LBL_IR_Klartext.Text = RC5_Klartext(data_IR(1)) & "                    "
 
                     End If
                 End If
@@ -280,8 +280,8 @@ Friend Class MC1_Config
                 ' The 3-byte report is data(0) = 0 followed by one byte per port. Enabled writes
                 ' FF/FE and disabled writes FF/FF, so only bit 0 of the second port differs
                 ' between the two states.
-                data(1) = "&HFF"
-                data(2) = "&HFE"
+                data(1) = &HFF
+                data(2) = &HFE
                 Res = IowKitWrite(iowHandles(0), 0, data(0), 3)
                 ' IowKitWrite returns the number of bytes written, and anything other than 3 is
                 ' reported. The text boxes below are updated either way.
@@ -313,8 +313,8 @@ Friend Class MC1_Config
 
             If product_id = IOW24 Then
                 data(0) = 0
-                data(1) = "&HFF"
-                data(2) = "&HFF"
+                data(1) = &HFF
+                data(2) = &HFF
                 Res = IowKitWrite(iowHandles(0), 0, data(0), 3)
                 If Not Res = 3 Then
                     MsgBox("Write to IOW failed!", , "Error")

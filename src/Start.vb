@@ -95,8 +95,6 @@ Partial Public Class Start
     End Sub
 
     Public Sub PlayBackgroundSoundFile()
-        Dim obj_Storage As Object
-
         On Error Resume Next
 
         On Error GoTo 0
@@ -517,10 +515,7 @@ Partial Public Class Start
     ''' windows hold across the turn of a minute.
     ''' </summary>
     Private Function zeit() As Long
-        Dim na As Long
-        na = DateTime.UtcNow.Ticks \ TimeSpan.TicksPerMillisecond
-
-        Return na
+        Return DateTime.UtcNow.Ticks \ TimeSpan.TicksPerMillisecond
     End Function
 
     Private Sub Start_Trigger_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Trigger.Tick

@@ -1,7 +1,6 @@
 Public Class ir_Config
     Dim i As Integer
     Dim f As Integer
-    Dim no As String
 
     'Ok-Button
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
